@@ -1,0 +1,139 @@
+' Stores each pen's style, width and colour as text in the list columns and keeps the edit
+' controls in step with the rows. Selecting a row loads its values into the controls. The
+' controls' change handlers then write the values back into every selected row. The style column
+' holds the combo index minus one, and the colour column holds an OLE colour integer that the draw
+' handler paints.
+Option Strict Off
+Option Explicit On
+Friend Class PenDialog
+    Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Writes the chosen style's code into column 1 of each selected row, or inserts that subitem
+    ''' if the row lacks it. "Default" (index 0) is stored as "-1", and "Dash" (index 2) as " 1",
+    ''' because Str pads non-negative numbers with a space.
+    ''' </summary>
+    Private Sub CmbStyle_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmbStyle.SelectedIndexChanged
+        Dim i As Short
+        Dim Items As System.Windows.Forms.ListViewItem
+
+        If PenView.Items.Count > 1 Then
+            Items = PenView.Items(0)
+            For i = 0 To PenView.Items.Count - 1 Step 1
+                Items = PenView.Items(i)
+                If Items.Selected = True Then
+                    If Items.SubItems.Count > 1 Then
+                        Items.SubItems(1).Text = Str(CmbStyle.SelectedIndex - 1)
+                    Else
+                        Items.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, Str(CmbStyle.SelectedIndex - 1)))
+                    End If
+                End If
+            Next i
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Runs on every keystroke and copies the width text into column 2 unchecked.
+    ''' </summary>
+    Private Sub EdtWidth_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EdtWidth.TextChanged
+        Dim i As Short
+        Dim Items As System.Windows.Forms.ListViewItem
+
+        If PenView.Items.Count > 1 Then
+            Items = PenView.Items(0)
+            For i = 0 To PenView.Items.Count - 1 Step 1
+                Items = PenView.Items(i)
+                If Items.Selected = True Then
+                    If Items.SubItems.Count > 2 Then
+                        Items.SubItems(2).Text = EdtWidth.Text
+                    Else
+                        Items.SubItems.Insert(2, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, EdtWidth.Text))
+                    End If
+                End If
+            Next i
+        End If
+    End Sub
+    ''' <summary>
+    ''' Stores the picked colour as its OLE integer, so pure red is saved as "255".
+    ''' </summary>
+    Private Sub Image1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Image1.Click
+        Dim i As Short
+        Dim Items As System.Windows.Forms.ListViewItem
+
+        ColorDialogColor.ShowDialog()
+        Image1.BackColor = ColorDialogColor.Color
+        If PenView.Items.Count > 1 Then
+            Items = PenView.Items(0)
+            For i = 0 To PenView.Items.Count - 1 Step 1
+                Items = PenView.Items(i)
+                If Items.Selected = True Then
+                    If Items.SubItems.Count > 3 Then
+                        Items.SubItems(3).Text = System.Drawing.ColorTranslator.ToOle(CType(Image1.BackColor, System.Drawing.Color)).ToString()
+                    Else
+                        Items.SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString()))
+                    End If
+                End If
+            Next i
+        End If
+    End Sub
+
+    Private Sub PenView_DrawColumnHeader(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawListViewColumnHeaderEventArgs) Handles PenView.DrawColumnHeader
+        e.DrawBackground()
+        e.DrawText()
+    End Sub
+
+    ''' <summary>
+    ''' Selected rows get the standard highlight. Otherwise column 3 paints both background and text
+    ''' in the stored colour, which hides the number. Column 3 text that is not numeric makes the
+    ''' conversion throw.
+    ''' </summary>
+    Private Sub PenView_DrawSubItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawListViewSubItemEventArgs) Handles PenView.DrawSubItem
+        If e.Item.Selected = True Then
+            e.DrawDefault = True
+        Else
+            If e.ColumnIndex = 3 Then
+                e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                e.DrawBackground()
+                e.DrawText()
+            Else
+                e.SubItem.BackColor = System.Drawing.Color.White
+                e.SubItem.ForeColor = System.Drawing.Color.Black
+                e.DrawBackground()
+                e.DrawText()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Loads the swatch, then the width, then the style from the event's row. Setting EdtWidth.Text
+    ''' and CmbStyle.SelectedIndex raises their change handlers, which write the values back to the
+    ''' selected rows.
+    ''' </summary>
+    Private Sub PenView_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles PenView.ItemSelectionChanged
+        Dim TS As String
+        Dim TI As Double
+
+        TS = e.Item.SubItems(1).Text
+        Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+        EdtWidth.Text = e.Item.SubItems(2).Text
+
+        ' CDbl accepts Str's padded output such as " 3". Codes -1 to 4 map to combo indexes 0 to
+        ' 5, and any other code falls back to "Default".
+        TI = Int(CDbl(TS))
+        If TI = -1 Then
+            CmbStyle.SelectedIndex = 0
+        ElseIf TI = 0 Then
+            CmbStyle.SelectedIndex = 1
+        ElseIf TI = 1 Then
+            CmbStyle.SelectedIndex = 2
+        ElseIf TI = 2 Then
+            CmbStyle.SelectedIndex = 3
+        ElseIf TI = 3 Then
+            CmbStyle.SelectedIndex = 4
+        ElseIf TI = 4 Then
+            CmbStyle.SelectedIndex = 5
+        Else
+            CmbStyle.SelectedIndex = 0
+        End If
+    End Sub
+End Class
