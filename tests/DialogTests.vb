@@ -1,0 +1,71 @@
+Imports RxClientViewSample
+
+' The Vector Layers and Pen Table items, answered in their dialogs as a user would.
+Public Class DialogTests
+
+    <Fact>
+    Public Sub VectorLayersOkAppliesTheToggledStates()
+        Dim form = StartForm()
+        OpenFile(form, Drawing(20, 20))
+        Dim redraws As Integer = Peek(form.RxClientView1, "mRedraws")
+        Answer(Of LayersDialog)(
+            Sub(dialog)
+                Assert.Equal("On", dialog.LayerView.Items(0).SubItems(3).Text)
+                dialog.LayerView.Items(0).Selected = True
+                dialog.btnToggle.PerformClick()
+                dialog.OKButton.PerformClick()
+            End Sub)
+        form.mnuVectorLayers.PerformClick()
+        Assert.Equal(0, form.RxClientView1.FileLayerState(0))
+        Assert.Equal(redraws + 1, Peek(form.RxClientView1, "mRedraws"))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub VectorLayersCancelRestoresTheFilesStates()
+        Dim form = StartForm()
+        OpenFile(form, Drawing(20, 20))
+        form.RxClientView1.FileLayerState(0) = 0
+        Answer(Of LayersDialog)(
+            Sub(dialog)
+                dialog.btnAllOff.PerformClick()
+                dialog.CancelButton_Renamed.PerformClick()
+            End Sub)
+        form.mnuVectorLayers.PerformClick()
+        Assert.Equal(1, form.RxClientView1.FileLayerState(0))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PenTableOkWritesTheEditedRowsBack()
+        Dim form = StartForm()
+        Dim view = form.RxClientView1
+        Answer(Of PenDialog)(
+            Sub(dialog)
+                dialog.PenView.Items(1).Selected = True
+                dialog.EdtWidth.Text = "0.5"
+                dialog.CmbStyle.SelectedIndex = 3
+                dialog.OKButton.PerformClick()
+            End Sub)
+        form.mnuPenTable.PerformClick()
+        Assert.Equal(0.5, view.PenWidth(1))
+        Assert.Equal(2, view.PenStyle(1))
+        Assert.Equal(Color.Red.ToArgb(), CType(view.PenColor(1), Color).ToArgb())
+        Assert.Equal(0.25, view.PenWidth(0))
+        Assert.Equal({1, 0, 1}, {view.PenTableEnable, view.PenTableScaled, view.PenTableUnit})
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PenTableCancelRestoresTheTable()
+        Dim form = StartForm()
+        Dim view = form.RxClientView1
+        view.PenWidth(1) = 3
+        Answer(Of PenDialog)(Sub(dialog) dialog.CancelButton_Renamed.PerformClick())
+        form.mnuPenTable.PerformClick()
+        Assert.Equal(0.25, view.PenWidth(1))
+        Assert.Equal(0, view.PenTableEnable)
+        form.Close()
+    End Sub
+
+End Class
