@@ -45,16 +45,23 @@ Public Class DialogTests
                 dialog.PenView.Items(1).Selected = True
                 dialog.EdtWidth.Text = "0.5"
                 dialog.CmbStyle.SelectedIndex = 3
+                dialog.ColorDialogColor.Color = Color.Blue
+                Answer(Of Form)(Sub(colors) Descendants(colors).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick(), "Color")
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog.Image1, {EventArgs.Empty})
                 dialog.OKButton.PerformClick()
             End Sub)
         form.mnuPenTable.PerformClick()
         Assert.Equal(0.5, view.PenWidth(1))
         Assert.Equal(2, view.PenStyle(1))
-        Assert.Equal(Color.Red.ToArgb(), CType(view.PenColor(1), Color).ToArgb())
+        Assert.Equal(Color.Blue.ToArgb(), CType(view.PenColor(1), Color).ToArgb())
         Assert.Equal(0.25, view.PenWidth(0))
         Assert.Equal({1, 0, 1}, {view.PenTableEnable, view.PenTableScaled, view.PenTableUnit})
         form.Close()
     End Sub
+
+    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
 
     <Fact>
     Public Sub PenTableCancelRestoresTheTable()

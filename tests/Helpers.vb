@@ -12,13 +12,13 @@ Module Helpers
         Return form
     End Function
 
-    ' Runs answer on the first open form of type T once it shows.
-    Sub Answer(Of T As Form)(ByVal answer As Action(Of T))
+    ' Runs answer on the first open form of type T, with the given title if one is given, once it shows.
+    Sub Answer(Of T As Form)(ByVal answer As Action(Of T), Optional ByVal title As String = Nothing)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 For Each open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                    If TypeOf open Is T AndAlso open.Visible AndAlso Not TypeOf open Is Global.RxClientViewSample.RxClientViewSample Then
+                    If TypeOf open Is T AndAlso open.Visible AndAlso (title Is Nothing OrElse open.Text = title) AndAlso Not TypeOf open Is Global.RxClientViewSample.RxClientViewSample Then
                         timer.Stop()
                         answer(CType(open, T))
                         Exit For
