@@ -126,7 +126,7 @@ Namespace Global.AxRXCLIENTVIEWLib
                 mSource = value
                 mPages = 1
                 Try
-                    Using img As System.Drawing.Image = System.Drawing.Image.FromStream(System.IO.File.OpenRead(value))
+                    Using file As System.IO.Stream = System.IO.File.OpenRead(value), img As System.Drawing.Image = System.Drawing.Image.FromStream(file)
                         mDocWidth = img.Width
                         mDocHeight = img.Height
                         mPages = img.GetFrameCount(System.Drawing.Imaging.FrameDimension.Page)
