@@ -46,7 +46,7 @@ Public Class DialogTests
                 dialog.EdtWidth.Text = "0.5"
                 dialog.CmbStyle.SelectedIndex = 3
                 dialog.ColorDialogColor.Color = Color.Blue
-                Answer(Of Form)(Sub(colors) Descendants(colors).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick(), "Color")
+                Answer(Of Form)(Sub(colors) Press(colors, "OK"), "Color")
                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog.Image1, {EventArgs.Empty})
                 dialog.OKButton.PerformClick()
             End Sub)
@@ -58,10 +58,6 @@ Public Class DialogTests
         Assert.Equal({1, 0, 1}, {view.PenTableEnable, view.PenTableScaled, view.PenTableUnit})
         form.Close()
     End Sub
-
-    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
-    End Function
 
     <Fact>
     Public Sub PenTableCancelRestoresTheTable()

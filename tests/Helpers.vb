@@ -56,13 +56,22 @@ Module Helpers
         Return path
     End Function
 
+    ' Presses the button with the given text anywhere in the dialog.
+    Sub Press(ByVal dialog As Form, ByVal text As String)
+        Descendants(dialog).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
+    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
     ' Picks the file in the Open dialog the way a user does: types its name and presses Open.
     Sub OpenFile(ByVal form As Global.RxClientViewSample.RxClientViewSample, ByVal path As String)
         Answer(Of Form)(
             Sub(dialog)
                 Dim boxes = dialog.Controls.OfType(Of ComboBox)().Where(Function(c) c.Text = "")
                 boxes.First().Text = path
-                dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                Press(dialog, "Open")
             End Sub)
         form.mnuOpen.PerformClick()
     End Sub

@@ -33,7 +33,7 @@ Public Class MenuTests
     Public Sub OpenCancelledLeavesNoDocument()
         Dim form = StartForm()
         OpenFile(form, Drawing(40, 30))
-        Answer(Of Form)(Sub(dialog) dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
+        Answer(Of Form)(Sub(dialog) Press(dialog, "Cancel"))
         form.mnuOpen.PerformClick()
         Assert.Equal("", form.RxClientView1.Source)
         form.Close()
