@@ -126,14 +126,15 @@ Partial Friend Class LayersDialog
         If (e.Item.Selected) Then
             e.DrawDefault = True
         ElseIf (e.ColumnIndex = 2) Then
-            e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
-            e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
+            If e.SubItem.BackColor <> System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text)) Then e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
+            If e.SubItem.ForeColor <> System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text)) Then e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
             e.DrawBackground()
             e.DrawText()
         Else
-            ' These assignments change the stored subitem colours, not only this paint pass.
-            e.SubItem.BackColor = System.Drawing.Color.White
-            e.SubItem.ForeColor = System.Drawing.Color.Black
+            ' These assignments change the stored subitem colours, not only this paint pass, and each
+            ' one draws the list again, so a colour is set only where it differs.
+            If e.SubItem.BackColor <> System.Drawing.Color.White Then e.SubItem.BackColor = System.Drawing.Color.White
+            If e.SubItem.ForeColor <> System.Drawing.Color.Black Then e.SubItem.ForeColor = System.Drawing.Color.Black
             e.DrawBackground()
             e.DrawText()
         End If

@@ -91,13 +91,13 @@ Friend Class PenDialog
             e.DrawDefault = True
         Else
             If e.ColumnIndex = 3 Then
-                e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
-                e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                If e.SubItem.BackColor <> System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text))) Then e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                If e.SubItem.ForeColor <> System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text))) Then e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
                 e.DrawBackground()
                 e.DrawText()
             Else
-                e.SubItem.BackColor = System.Drawing.Color.White
-                e.SubItem.ForeColor = System.Drawing.Color.Black
+                If e.SubItem.BackColor <> System.Drawing.Color.White Then e.SubItem.BackColor = System.Drawing.Color.White
+                If e.SubItem.ForeColor <> System.Drawing.Color.Black Then e.SubItem.ForeColor = System.Drawing.Color.Black
                 e.DrawBackground()
                 e.DrawText()
             End If

@@ -71,4 +71,39 @@ Public Class DialogTests
         form.Close()
     End Sub
 
+    ' Once shown, neither list draws again while nothing changes: a draw must not set off another.
+    <Fact>
+    Public Sub BothDialogsSettleOnceDrawn()
+        Dim form = StartForm()
+        OpenFile(form, Drawing(20, 20))
+        Assert.Equal(0, QuietDraws(Of LayersDialog)(Function(dialog) dialog.LayerView, AddressOf form.mnuVectorLayers.PerformClick))
+        Assert.Equal(0, QuietDraws(Of PenDialog)(Function(dialog) dialog.PenView, AddressOf form.mnuPenTable.PerformClick))
+        form.Close()
+    End Sub
+
+    ' Opens the dialog, lets its list draw for a second, and counts the draws in the second after.
+    ' A list that keeps drawing closes its dialog after a thousand draws, so the count is kept.
+    Private Function QuietDraws(Of T As Form)(ByVal list As Func(Of T, ListView), ByVal open As Action) As Integer
+        Dim draws As Integer
+        Answer(Of T)(
+            Sub(dialog)
+                AddHandler list(dialog).DrawSubItem,
+                    Sub()
+                        draws += 1
+                        If draws > 1000 Then dialog.Close()
+                    End Sub
+                For pass As Integer = 1 To 2
+                    If dialog.Visible Then draws = 0
+                    Dim until As Date = Date.Now.AddSeconds(1)
+                    Do While Date.Now < until
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(10)
+                    Loop
+                Next
+                dialog.Close()
+            End Sub)
+        open()
+        Return draws
+    End Function
+
 End Class
