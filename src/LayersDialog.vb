@@ -126,8 +126,9 @@ Partial Friend Class LayersDialog
         If (e.Item.Selected) Then
             e.DrawDefault = True
         ElseIf (e.ColumnIndex = 2) Then
-            If e.SubItem.BackColor <> System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text)) Then e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
-            If e.SubItem.ForeColor <> System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text)) Then e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
+            Dim RowColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(2).Text))
+            If e.SubItem.BackColor <> RowColor Then e.SubItem.BackColor = RowColor
+            If e.SubItem.ForeColor <> RowColor Then e.SubItem.ForeColor = RowColor
             e.DrawBackground()
             e.DrawText()
         Else

@@ -91,8 +91,9 @@ Friend Class PenDialog
             e.DrawDefault = True
         Else
             If e.ColumnIndex = 3 Then
-                If e.SubItem.BackColor <> System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text))) Then e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
-                If e.SubItem.ForeColor <> System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text))) Then e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                Dim RowColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                If e.SubItem.BackColor <> RowColor Then e.SubItem.BackColor = RowColor
+                If e.SubItem.ForeColor <> RowColor Then e.SubItem.ForeColor = RowColor
                 e.DrawBackground()
                 e.DrawText()
             Else
