@@ -42,7 +42,7 @@ Partial Friend Class LayersDialog
     For i = 0 To LayerView.Items.Count - 1
       item = LayerView.Items(i)
       ' Only selected rows change, and any text other than "On" or "Off" is left as it is.
-      If item.Selected Then
+      If item.Selected And item.SubItems.Count > 3 Then
         If item.SubItems(3).Text = "On" Then
           If item.SubItems.Count > 3 Then
             item.SubItems(3).Text = "Off"
@@ -67,7 +67,7 @@ Partial Friend Class LayersDialog
     ' A double-click does the same as the Toggle button.
     For i = 0 To LayerView.Items.Count - 1
       item = LayerView.Items(i)
-      If item.Selected Then
+      If item.Selected And item.SubItems.Count > 3 Then
         If item.SubItems(3).Text = "On" Then
           If item.SubItems.Count > 3 Then
             item.SubItems(3).Text = "Off"

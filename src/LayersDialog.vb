@@ -66,8 +66,8 @@ Partial Friend Class LayersDialog
         Dim iLayerIndex As Short
         For iLayerIndex = 0 To LayerView.Items.Count - 1
             Item = LayerView.Items.Item(iLayerIndex)
-            If Item.Selected Then
-                ' Reading Item(3) here requires the row to already have a State subitem.
+            ' A row without a State subitem has no state to flip.
+            If Item.Selected And Item.SubItems.Count > 3 Then
                 If Item.SubItems.Item(3).Text = "On" Then
                     If Item.SubItems.Count > 3 Then
                         Item.SubItems.Item(3).Text = "Off"
@@ -95,7 +95,7 @@ Partial Friend Class LayersDialog
         Dim iLayerIndex As Short
         For iLayerIndex = 0 To LayerView.Items.Count - 1
             Item = LayerView.Items.Item(iLayerIndex)
-            If Item.Selected Then
+            If Item.Selected And Item.SubItems.Count > 3 Then
                 If Item.SubItems.Item(3).Text = "On" Then
                     If Item.SubItems.Count > 3 Then
                         Item.SubItems.Item(3).Text = "Off"

@@ -1,10 +1,12 @@
 Friend Class PenDialog
     Inherits System.Windows.Forms.Form
+    ' True while a row's values are loaded into the editors, so that loading writes into no row.
+    Private LoadingRow As Boolean
     Private Sub CmbStyle_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmbStyle.SelectedIndexChanged
         Dim Itm As System.Windows.Forms.ListViewItem
         Dim i As Short
 
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 And Not LoadingRow Then
             Itm = PenView.Items.Item(0)
 
             For i = 0 To PenView.Items.Count - 1
@@ -30,7 +32,7 @@ Friend Class PenDialog
         Dim Itm As System.Windows.Forms.ListViewItem
         Dim i As Short
 
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 And Not LoadingRow Then
             Itm = PenView.Items.Item(0)
 
             For i = 0 To PenView.Items.Count - 1
@@ -55,10 +57,10 @@ Friend Class PenDialog
         Dim Itm As System.Windows.Forms.ListViewItem
         Dim i As Short
 
-        ColorDialogColor.ShowDialog()
+        If ColorDialogColor.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Image1.BackColor = ColorDialogColor.Color
 
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 Then
 
             Itm = PenView.Items.Item(0)
 
@@ -112,9 +114,10 @@ Friend Class PenDialog
         Dim strTmp As String
 
         ' Columns 1 to 3 must hold numeric text, as Int throws on anything else. Setting the
-        ' editors below can raise their change handlers, which write the values into every
-        ' selected row.
+        ' editors below can raise their change handlers, which LoadingRow keeps from writing this
+        ' row's values into the other selected rows.
         strTmp = e.Item.SubItems.Item(1).Text
+        LoadingRow = True
         Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems.Item(3).Text)))
         EdtWidth.Text = e.Item.SubItems.Item(2).Text
 
@@ -137,6 +140,7 @@ Friend Class PenDialog
                 CmbStyle.SelectedIndex = 0
 
         End Select
+        LoadingRow = False
 
     End Sub
 End Class

@@ -1,12 +1,14 @@
 ' Stores each pen's style, width and colour as text in the list columns and keeps the edit
-' controls in step with the rows. Selecting a row loads its values into the controls. The
-' controls' change handlers then write the values back into every selected row. The style column
+' controls in step with the rows. Selecting a row loads its values into the controls. A change
+' made in a control is then written into every selected row. The style column
 ' holds the combo index minus one, and the colour column holds an OLE colour integer that the draw
 ' handler paints.
 Option Strict Off
 Option Explicit On
 Friend Class PenDialog
     Inherits System.Windows.Forms.Form
+    ' True while a row's values are loaded into the controls, so that loading writes into no row.
+    Private LoadingRow As Boolean
     ''' <summary>
     ''' Writes the chosen style's code into column 1 of each selected row, or inserts that subitem
     ''' if the row lacks it. "Default" (index 0) is stored as "-1", and "Dash" (index 2) as " 1",
@@ -16,7 +18,7 @@ Friend Class PenDialog
         Dim i As Short
         Dim Items As System.Windows.Forms.ListViewItem
 
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 And Not LoadingRow Then
             Items = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Items = PenView.Items(i)
@@ -38,7 +40,7 @@ Friend Class PenDialog
         Dim i As Short
         Dim Items As System.Windows.Forms.ListViewItem
 
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 And Not LoadingRow Then
             Items = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Items = PenView.Items(i)
@@ -59,9 +61,9 @@ Friend Class PenDialog
         Dim i As Short
         Dim Items As System.Windows.Forms.ListViewItem
 
-        ColorDialogColor.ShowDialog()
+        If ColorDialogColor.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Image1.BackColor = ColorDialogColor.Color
-        If PenView.Items.Count > 1 Then
+        If PenView.Items.Count > 0 Then
             Items = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Items = PenView.Items(i)
@@ -107,14 +109,15 @@ Friend Class PenDialog
 
     ''' <summary>
     ''' Loads the swatch, then the width, then the style from the event's row. Setting EdtWidth.Text
-    ''' and CmbStyle.SelectedIndex raises their change handlers, which write the values back to the
-    ''' selected rows.
+    ''' and CmbStyle.SelectedIndex raises their change handlers, which LoadingRow keeps from writing
+    ''' that row's values into the other selected rows.
     ''' </summary>
     Private Sub PenView_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles PenView.ItemSelectionChanged
         Dim TS As String
         Dim TI As Double
 
         TS = e.Item.SubItems(1).Text
+        LoadingRow = True
         Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
         EdtWidth.Text = e.Item.SubItems(2).Text
 
@@ -136,5 +139,6 @@ Friend Class PenDialog
         Else
             CmbStyle.SelectedIndex = 0
         End If
+        LoadingRow = False
     End Sub
 End Class

@@ -139,9 +139,9 @@ Friend Class RxClientViewSample
         RxClientView1.OverlayDialog()
     End Sub
     Public Sub mnuPageDwn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPageDwn.Click
-        ' Advances only while ActivePage is below the page count of the active layout. When that
-        ' count is -1, it advances with no upper bound check.
-        If RxClientView1.ActivePage < RxClientView1.get_LayoutPages(RxClientView1.ActiveLayout) Or RxClientView1.get_LayoutPages(RxClientView1.ActiveLayout) = -1 Then
+        ' Advances only while ActivePage, counted from 0, is below the last page of the active
+        ' layout. When the page count is -1, it advances with no upper bound check.
+        If RxClientView1.ActivePage < RxClientView1.get_LayoutPages(RxClientView1.ActiveLayout) - 1 Or RxClientView1.get_LayoutPages(RxClientView1.ActiveLayout) = -1 Then
             RxClientView1.ActivePage = RxClientView1.ActivePage + 1
         End If
     End Sub
@@ -222,10 +222,10 @@ Friend Class RxClientViewSample
 
                 RxClientView1.set_PenWidth(i, Val(Pen.SubItems(2).Text))
 
-                ' The Color column holds an OLE color integer from ColorTranslator.ToOle, so the
-                ' same number form goes back in. Pure red, for example, is stored as 255, because
-                ' OLE packs colors blue-green-red.
-                RxClientView1.set_PenColor(i, Int(Pen.SubItems(3).Text))
+                ' The Color column holds an OLE color integer from ColorTranslator.ToOle, so
+                ' FromOle turns it back into a Color. Pure red, for example, is stored as 255,
+                ' because OLE packs colors blue-green-red.
+                RxClientView1.set_PenColor(i, System.Drawing.ColorTranslator.FromOle(Int(Pen.SubItems(3).Text)))
                 i = i + 1
             Loop
             ' This is applied only after every row has been written.
@@ -354,9 +354,9 @@ Friend Class RxClientViewSample
             i = 0
             Do While i < LayersDialog.LayerView.Items.Count
                 Layer = LayersDialog.LayerView.Items.Item(i)
-                ' Any text other than exactly "On" turns the layer off. Row i maps to layer i,
-                ' because the Number column was built from Str(i).
-                If Layer.SubItems.Item(3).Text = "On" Then
+                ' Any text other than exactly "On", or none, turns the layer off. Row i maps to
+                ' layer i, because the Number column was built from Str(i).
+                If Layer.SubItems.Count > 3 AndAlso Layer.SubItems.Item(3).Text = "On" Then
                     LayerState = 1
                 Else
                     LayerState = 0

@@ -165,9 +165,9 @@ Friend Class RxClientViewSample
 		RxClientView1.OverlayDialog()
 	End Sub
 	Public Sub mnuPageDwn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPageDwn.Click
-		' Advances while ActivePage is below the value LayoutPages gives for the active layout. If
+		' Advances while ActivePage, counted from 0, is below the last page of the active layout. If
 		' LayoutPages returns -1, the page always advances, with no upper limit checked here.
-		If RxClientView1.ActivePage < RxClientView1.LayoutPages(RxClientView1.ActiveLayout) Or RxClientView1.LayoutPages(RxClientView1.ActiveLayout) = - 1 Then
+		If RxClientView1.ActivePage < RxClientView1.LayoutPages(RxClientView1.ActiveLayout) - 1 Or RxClientView1.LayoutPages(RxClientView1.ActiveLayout) = - 1 Then
 			RxClientView1.ActivePage = RxClientView1.ActivePage + 1
 		End If
 	End Sub
@@ -233,10 +233,10 @@ Friend Class RxClientViewSample
 				Item = PenDialog.PenView.Items.Item(i)
                 ' Int and Val parse the displayed text back to numbers. Str(0.35) shows as " .35",
                 ' and Val(" .35") returns 0.35, so a fractional width survives the round trip. Int
-                ' drops any fraction from style and color.
+                ' drops any fraction from style and color, which goes back as the Color it stands for.
                 RxClientView1.PenStyle(i) = Int(Item.SubItems.Item(1).Text)
                 RxClientView1.PenWidth(i) = Val(Item.SubItems.Item(2).Text)
-                RxClientView1.PenColor(i) = Int(Item.SubItems.Item(3).Text)
+                RxClientView1.PenColor(i) = System.Drawing.ColorTranslator.FromOle(Int(Item.SubItems.Item(3).Text))
 			Next 
 			' OK turns the edited table on. Cancel turns it off and calls PenTableRestore. Redraw
 			' runs after both paths so the view shows the result.
@@ -366,9 +366,9 @@ Friend Class RxClientViewSample
 		If LayersDialog.DialogResult = System.Windows.Forms.DialogResult.OK Then
 			For i = 0 To LayersDialog.LayerView.Items.Count - 1
 				Item = LayersDialog.LayerView.Items.Item(i)
-				' Only the exact text "On" turns a layer on; any other text, including "on", sets
-				' it to 0.
-				If Item.SubItems.Item(3).Text = "On" Then
+				' Only the exact text "On" turns a layer on; any other text, including "on", or a
+				' missing State cell sets it to 0.
+				If Item.SubItems.Count > 3 AndAlso Item.SubItems.Item(3).Text = "On" Then
 					lb_State = 1
 				Else 
 					lb_State = 0

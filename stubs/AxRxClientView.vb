@@ -256,17 +256,12 @@ Namespace Global.AxRXCLIENTVIEWLib
             End Set
         End Property
 
-        ' Reads as a Color; takes a Color or an OLE colour number.
-        Public Property PenColor(ByVal index As Integer) As Object
+        Public Property PenColor(ByVal index As Integer) As System.Drawing.Color
             Get
                 Return mPens(index).Color
             End Get
-            Set(ByVal value As Object)
-                If TypeOf value Is System.Drawing.Color Then
-                    mPens(index).Color = value
-                Else
-                    mPens(index).Color = System.Drawing.ColorTranslator.FromOle(CInt(value))
-                End If
+            Set(ByVal value As System.Drawing.Color)
+                mPens(index).Color = value
             End Set
         End Property
 

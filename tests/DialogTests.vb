@@ -45,18 +45,46 @@ Public Class DialogTests
                 dialog.PenView.Items(1).Selected = True
                 dialog.EdtWidth.Text = "0.5"
                 dialog.CmbStyle.SelectedIndex = 3
-                dialog.ColorDialogColor.Color = Color.Blue
-                Answer(Of Form)(Sub(colors) Press(colors, "OK"), "Color")
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog.Image1, {EventArgs.Empty})
+                PickColor(dialog, Color.Blue, "OK")
+                ' A cancelled pick, and a row added to the selection, leave the edited row as it is.
+                PickColor(dialog, Color.Yellow, "Cancel")
+                dialog.PenView.Items(2).Selected = True
                 dialog.OKButton.PerformClick()
             End Sub)
         form.mnuPenTable.PerformClick()
         Assert.Equal(0.5, view.PenWidth(1))
         Assert.Equal(2, view.PenStyle(1))
-        Assert.Equal(Color.Blue.ToArgb(), CType(view.PenColor(1), Color).ToArgb())
+        Assert.Equal(Color.Blue.ToArgb(), view.PenColor(1).ToArgb())
         Assert.Equal(0.25, view.PenWidth(0))
         Assert.Equal({1, 0, 1}, {view.PenTableEnable, view.PenTableScaled, view.PenTableUnit})
         form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PenTableWithOnePenTakesItsEdits()
+        Dim form = StartForm()
+        Dim view = form.RxClientView1
+        Peek(view, "mPens").RemoveRange(1, 7)
+        Answer(Of PenDialog)(
+            Sub(dialog)
+                dialog.PenView.Items(0).Selected = True
+                dialog.EdtWidth.Text = "0.5"
+                dialog.CmbStyle.SelectedIndex = 3
+                PickColor(dialog, Color.Blue, "OK")
+                dialog.OKButton.PerformClick()
+            End Sub)
+        form.mnuPenTable.PerformClick()
+        Assert.Equal(0.5, view.PenWidth(0))
+        Assert.Equal(2, view.PenStyle(0))
+        Assert.Equal(Color.Blue.ToArgb(), view.PenColor(0).ToArgb())
+        form.Close()
+    End Sub
+
+    ' Sets the colour chooser to the given colour, clicks the swatch and presses the given button.
+    Private Sub PickColor(ByVal dialog As PenDialog, ByVal color As Color, ByVal button As String)
+        dialog.ColorDialogColor.Color = color
+        Answer(Of Form)(Sub(colors) Press(colors, button), "Color")
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog.Image1, {EventArgs.Empty})
     End Sub
 
     <Fact>
