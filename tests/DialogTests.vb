@@ -42,19 +42,14 @@ Public Class DialogTests
         Dim view = form.RxClientView1
         Answer(Of PenDialog)(
             Sub(dialog)
-                dialog.PenView.Items(1).Selected = True
-                dialog.EdtWidth.Text = "0.5"
-                dialog.CmbStyle.SelectedIndex = 3
-                PickColor(dialog, Color.Blue, "OK")
+                EditRow(dialog, 1)
                 ' A cancelled pick, and a row added to the selection, leave the edited row as it is.
                 PickColor(dialog, Color.Yellow, "Cancel")
                 dialog.PenView.Items(2).Selected = True
                 dialog.OKButton.PerformClick()
             End Sub)
         form.mnuPenTable.PerformClick()
-        Assert.Equal(0.5, view.PenWidth(1))
-        Assert.Equal(2, view.PenStyle(1))
-        Assert.Equal(Color.Blue.ToArgb(), view.PenColor(1).ToArgb())
+        AssertEdited(view, 1)
         Assert.Equal(0.25, view.PenWidth(0))
         Assert.Equal({1, 0, 1}, {view.PenTableEnable, view.PenTableScaled, view.PenTableUnit})
         form.Close()
@@ -67,17 +62,27 @@ Public Class DialogTests
         Peek(view, "mPens").RemoveRange(1, 7)
         Answer(Of PenDialog)(
             Sub(dialog)
-                dialog.PenView.Items(0).Selected = True
-                dialog.EdtWidth.Text = "0.5"
-                dialog.CmbStyle.SelectedIndex = 3
-                PickColor(dialog, Color.Blue, "OK")
+                EditRow(dialog, 0)
                 dialog.OKButton.PerformClick()
             End Sub)
         form.mnuPenTable.PerformClick()
-        Assert.Equal(0.5, view.PenWidth(0))
-        Assert.Equal(2, view.PenStyle(0))
-        Assert.Equal(Color.Blue.ToArgb(), view.PenColor(0).ToArgb())
+        AssertEdited(view, 0)
         form.Close()
+    End Sub
+
+    ' Selects the row and gives it width 0.5, style "Dash" and blue, as a user would.
+    Private Sub EditRow(ByVal dialog As PenDialog, ByVal row As Integer)
+        dialog.PenView.Items(row).Selected = True
+        dialog.EdtWidth.Text = "0.5"
+        dialog.CmbStyle.SelectedIndex = 3
+        PickColor(dialog, Color.Blue, "OK")
+    End Sub
+
+    ' The pen holds what EditRow gave its row.
+    Private Sub AssertEdited(ByVal view As AxRXCLIENTVIEWLib.AxRxClientView, ByVal pen As Integer)
+        Assert.Equal(0.5, view.PenWidth(pen))
+        Assert.Equal(2, view.PenStyle(pen))
+        Assert.Equal(Color.Blue.ToArgb(), view.PenColor(pen).ToArgb())
     End Sub
 
     ' Sets the colour chooser to the given colour, clicks the swatch and presses the given button.
