@@ -111,19 +111,16 @@ Friend Class PenDialog
 
     End Sub
     Private Sub PenView_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles PenView.ItemSelectionChanged
-        Dim strTmp As String
-
         ' Columns 1 to 3 must hold numeric text, as Int throws on anything else. Setting the
         ' editors below can raise their change handlers, which LoadingRow keeps from writing this
         ' row's values into the other selected rows.
-        strTmp = e.Item.SubItems.Item(1).Text
         LoadingRow = True
         Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems.Item(3).Text)))
         EdtWidth.Text = e.Item.SubItems.Item(2).Text
 
         ' This reverses the offset used when the style is written, so " 1" selects index 2; any
         ' value outside -1 to 4 shows as "Default".
-        Select Case Int(CDbl(strTmp))
+        Select Case Int(CDbl(e.Item.SubItems.Item(1).Text))
             Case -1
                 CmbStyle.SelectedIndex = 0
             Case 0

@@ -16,17 +16,17 @@ Friend Class PenDialog
     ''' </summary>
     Private Sub CmbStyle_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmbStyle.SelectedIndexChanged
         Dim i As Short
-        Dim Items As System.Windows.Forms.ListViewItem
+        Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Items = PenView.Items(0)
+            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
-                Items = PenView.Items(i)
-                If Items.Selected = True Then
-                    If Items.SubItems.Count > 1 Then
-                        Items.SubItems(1).Text = Str(CmbStyle.SelectedIndex - 1)
+                Item = PenView.Items(i)
+                If Item.Selected = True Then
+                    If Item.SubItems.Count > 1 Then
+                        Item.SubItems(1).Text = Str(CmbStyle.SelectedIndex - 1)
                     Else
-                        Items.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, Str(CmbStyle.SelectedIndex - 1)))
+                        Item.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, Str(CmbStyle.SelectedIndex - 1)))
                     End If
                 End If
             Next i
@@ -38,17 +38,17 @@ Friend Class PenDialog
     ''' </summary>
     Private Sub EdtWidth_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EdtWidth.TextChanged
         Dim i As Short
-        Dim Items As System.Windows.Forms.ListViewItem
+        Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Items = PenView.Items(0)
+            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
-                Items = PenView.Items(i)
-                If Items.Selected = True Then
-                    If Items.SubItems.Count > 2 Then
-                        Items.SubItems(2).Text = EdtWidth.Text
+                Item = PenView.Items(i)
+                If Item.Selected = True Then
+                    If Item.SubItems.Count > 2 Then
+                        Item.SubItems(2).Text = EdtWidth.Text
                     Else
-                        Items.SubItems.Insert(2, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, EdtWidth.Text))
+                        Item.SubItems.Insert(2, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, EdtWidth.Text))
                     End If
                 End If
             Next i
@@ -59,19 +59,19 @@ Friend Class PenDialog
     ''' </summary>
     Private Sub Image1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Image1.Click
         Dim i As Short
-        Dim Items As System.Windows.Forms.ListViewItem
+        Dim Item As System.Windows.Forms.ListViewItem
 
         If ColorDialogColor.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Image1.BackColor = ColorDialogColor.Color
         If PenView.Items.Count > 0 Then
-            Items = PenView.Items(0)
+            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
-                Items = PenView.Items(i)
-                If Items.Selected = True Then
-                    If Items.SubItems.Count > 3 Then
-                        Items.SubItems(3).Text = System.Drawing.ColorTranslator.ToOle(CType(Image1.BackColor, System.Drawing.Color)).ToString()
+                Item = PenView.Items(i)
+                If Item.Selected = True Then
+                    If Item.SubItems.Count > 3 Then
+                        Item.SubItems(3).Text = System.Drawing.ColorTranslator.ToOle(CType(Image1.BackColor, System.Drawing.Color)).ToString()
                     Else
-                        Items.SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString()))
+                        Item.SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString()))
                     End If
                 End If
             Next i
@@ -113,28 +113,26 @@ Friend Class PenDialog
     ''' that row's values into the other selected rows.
     ''' </summary>
     Private Sub PenView_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles PenView.ItemSelectionChanged
-        Dim TS As String
-        Dim TI As Double
+        Dim StyleCode As Double
 
-        TS = e.Item.SubItems(1).Text
         LoadingRow = True
         Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
         EdtWidth.Text = e.Item.SubItems(2).Text
 
         ' CDbl accepts Str's padded output such as " 3". Codes -1 to 4 map to combo indexes 0 to
         ' 5, and any other code falls back to "Default".
-        TI = Int(CDbl(TS))
-        If TI = -1 Then
+        StyleCode = Int(CDbl(e.Item.SubItems(1).Text))
+        If StyleCode = -1 Then
             CmbStyle.SelectedIndex = 0
-        ElseIf TI = 0 Then
+        ElseIf StyleCode = 0 Then
             CmbStyle.SelectedIndex = 1
-        ElseIf TI = 1 Then
+        ElseIf StyleCode = 1 Then
             CmbStyle.SelectedIndex = 2
-        ElseIf TI = 2 Then
+        ElseIf StyleCode = 2 Then
             CmbStyle.SelectedIndex = 3
-        ElseIf TI = 3 Then
+        ElseIf StyleCode = 3 Then
             CmbStyle.SelectedIndex = 4
-        ElseIf TI = 4 Then
+        ElseIf StyleCode = 4 Then
             CmbStyle.SelectedIndex = 5
         Else
             CmbStyle.SelectedIndex = 0
