@@ -104,8 +104,8 @@ Partial Friend Class LayersDialog
     End If
     If e.ColumnIndex = 2 Then
       ' For column 2 we display the color.
-      e.SubItem.BackColor = ColorTranslator.FromOle(CType(VB.Conversion.Int(e.Item.SubItems(2).Text), Integer))
-      e.SubItem.ForeColor = ColorTranslator.FromOle(CType(VB.Conversion.Int(e.Item.SubItems(2).Text), Integer))
+      e.SubItem.BackColor = ColorTranslator.FromOle(VB.Conversion.Int(e.Item.SubItems(2).Text))
+      e.SubItem.ForeColor = ColorTranslator.FromOle(VB.Conversion.Int(e.Item.SubItems(2).Text))
       e.DrawBackground()
       e.DrawText()
       Return

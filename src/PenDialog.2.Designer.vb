@@ -24,10 +24,10 @@
         Me.ColorDialogColor = New System.Windows.Forms.ColorDialog
         Me.CmbStyle = New System.Windows.Forms.ComboBox
         Me.PenView = New System.Windows.Forms.ListView
-        Me._PenView_ColumnHeader_1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me._PenView_ColumnHeader_2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me._PenView_ColumnHeader_3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me._PenView_ColumnHeader_4 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me._PenView_ColumnHeader_1 = New System.Windows.Forms.ColumnHeader
+        Me._PenView_ColumnHeader_2 = New System.Windows.Forms.ColumnHeader
+        Me._PenView_ColumnHeader_3 = New System.Windows.Forms.ColumnHeader
+        Me._PenView_ColumnHeader_4 = New System.Windows.Forms.ColumnHeader
         Me.EdtWidth = New System.Windows.Forms.TextBox
         Me.CancelButton_Renamed = New System.Windows.Forms.Button
         Me.OKButton = New System.Windows.Forms.Button

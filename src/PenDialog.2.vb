@@ -7,8 +7,6 @@ Friend Class PenDialog
         Dim i As Short
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Itm = PenView.Items.Item(0)
-
             For i = 0 To PenView.Items.Count - 1
                 Itm = PenView.Items.Item(i)
 
@@ -33,8 +31,6 @@ Friend Class PenDialog
         Dim i As Short
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Itm = PenView.Items.Item(0)
-
             For i = 0 To PenView.Items.Count - 1
                 Itm = PenView.Items.Item(i)
 
@@ -62,8 +58,6 @@ Friend Class PenDialog
 
         If PenView.Items.Count > 0 Then
 
-            Itm = PenView.Items.Item(0)
-
             For i = 0 To PenView.Items.Count - 1
                 Itm = PenView.Items.Item(i)
 
@@ -72,7 +66,7 @@ Friend Class PenDialog
                     If Itm.SubItems.Count > 3 Then
                         ' The colour is kept as its OLE integer, with red in the low byte: pure
                         ' red is 255, pure blue 16711680.
-                        Itm.SubItems.Item(3).Text = CStr(System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString)
+                        Itm.SubItems.Item(3).Text = System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString
                     Else
                         Itm.SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString))
                     End If
@@ -97,8 +91,8 @@ Friend Class PenDialog
         ElseIf e.ColumnIndex = 3 Then
             ' Back and fore colours match, so the number is hidden and the cell shows only the pen
             ' colour.
-            e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems.Item(3).Text)))
-            e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems.Item(3).Text)))
+            e.SubItem.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems.Item(3).Text))
+            e.SubItem.ForeColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems.Item(3).Text))
             e.DrawBackground()
             e.DrawText()
         Else
@@ -115,7 +109,7 @@ Friend Class PenDialog
         ' editors below can raise their change handlers, which LoadingRow keeps from writing this
         ' row's values into the other selected rows.
         LoadingRow = True
-        Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems.Item(3).Text)))
+        Image1.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems.Item(3).Text))
         EdtWidth.Text = e.Item.SubItems.Item(2).Text
 
         ' This reverses the offset used when the style is written, so " 1" selects index 2; any

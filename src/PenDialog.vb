@@ -19,7 +19,6 @@ Friend Class PenDialog
         Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
@@ -41,7 +40,6 @@ Friend Class PenDialog
         Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
@@ -64,12 +62,11 @@ Friend Class PenDialog
         If ColorDialogColor.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Image1.BackColor = ColorDialogColor.Color
         If PenView.Items.Count > 0 Then
-            Item = PenView.Items(0)
             For i = 0 To PenView.Items.Count - 1 Step 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
                     If Item.SubItems.Count > 3 Then
-                        Item.SubItems(3).Text = System.Drawing.ColorTranslator.ToOle(CType(Image1.BackColor, System.Drawing.Color)).ToString()
+                        Item.SubItems(3).Text = System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString()
                     Else
                         Item.SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, System.Drawing.ColorTranslator.ToOle(Image1.BackColor).ToString()))
                     End If
@@ -93,7 +90,7 @@ Friend Class PenDialog
             e.DrawDefault = True
         Else
             If e.ColumnIndex = 3 Then
-                Dim RowColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+                Dim RowColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(3).Text))
                 If e.SubItem.BackColor <> RowColor Then e.SubItem.BackColor = RowColor
                 If e.SubItem.ForeColor <> RowColor Then e.SubItem.ForeColor = RowColor
                 e.DrawBackground()
@@ -116,7 +113,7 @@ Friend Class PenDialog
         Dim StyleCode As Double
 
         LoadingRow = True
-        Image1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(Int(e.Item.SubItems(3).Text)))
+        Image1.BackColor = System.Drawing.ColorTranslator.FromOle(Int(e.Item.SubItems(3).Text))
         EdtWidth.Text = e.Item.SubItems(2).Text
 
         ' CDbl accepts Str's padded output such as " 3". Codes -1 to 4 map to combo indexes 0 to
