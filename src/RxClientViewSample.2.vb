@@ -164,7 +164,6 @@ Friend Class RxClientViewSample
     ''' </summary>
     Public Sub mnuPenTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPenTable.Click
         Dim i As Short
-        Dim S_Str As String
         Dim Pen As System.Windows.Forms.ListViewItem
 
         PenDialog.PenView.Clear()
@@ -181,8 +180,7 @@ Friend Class RxClientViewSample
 
         For i = 0 To RxClientView1.PenTablePens - 1
 
-            S_Str = RxClientView1.get_PenNumber(i).ToString()
-            Pen = PenDialog.PenView.Items.Add(S_Str)
+            Pen = PenDialog.PenView.Items.Add(RxClientView1.get_PenNumber(i).ToString())
             ' Row i is written back to pen index i, so the dialog must keep the rows in their
             ' original order and count. The Number column is only shown and is never read back.
             If Pen.SubItems.Count > 1 Then
@@ -305,7 +303,6 @@ Friend Class RxClientViewSample
     ''' </summary>
     Public Sub mnuVectorLayers_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuVectorLayers.Click
         Dim i As Short
-        Dim S_Str As String
         Dim Layer As System.Windows.Forms.ListViewItem
         Dim LayerState As Short
 
@@ -317,8 +314,7 @@ Friend Class RxClientViewSample
         LayersDialog.LayerView.Columns.Add("State", 60, System.Windows.Forms.HorizontalAlignment.Left)
 
         For i = 0 To RxClientView1.FileLayers - 1
-            S_Str = Str(i)
-            Layer = LayersDialog.LayerView.Items.Add(S_Str)
+            Layer = LayersDialog.LayerView.Items.Add(Str(i))
             If Layer.SubItems.Count > 1 Then
                 Layer.SubItems.Item(1).Text = RxClientView1.get_FileLayerName(i)
             Else

@@ -188,7 +188,6 @@ Friend Class RxClientViewSample
 	''' table, and always redraws.
 	''' </summary>
 	Public Sub mnuPenTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPenTable.Click
-        Dim ls_strPen As String
         Dim Item As ListViewItem
 		Dim i As Short
 		' Make 4 columns
@@ -203,8 +202,7 @@ Friend Class RxClientViewSample
 		' With zero pens the loop does not run and the list is empty. Because i is a Short, a pen
 		' count above 32768 would overflow the loop bound.
 		For i = 0 To RxClientView1.PenTablePens - 1
-			ls_strPen = RxClientView1.PenNumber(i).ToString()
-			Item = PenDialog.PenView.Items.Add(ls_strPen)
+			Item = PenDialog.PenView.Items.Add(RxClientView1.PenNumber(i).ToString())
 			' A new ListViewItem holds one subitem, its own text, so on a fresh row the Insert
 			' branches run. The Count checks keep the column positions right either way.
 			If Item.SubItems.Count > 1 Then
@@ -319,7 +317,6 @@ Friend Class RxClientViewSample
 	''' text. On cancel it calls FileLayerRestore instead, and always redraws.
 	''' </summary>
 	Public Sub mnuVectorLayers_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuVectorLayers.Click
-        Dim ls_num As String
         Dim Item As ListViewItem
         Dim lb_State As Short
 		Dim i As Short
@@ -333,8 +330,7 @@ Friend Class RxClientViewSample
 		For i = 0 To RxClientView1.FileLayers - 1
 			' Str gives the row number a leading space, for example " 0"; this column is only
 			' shown and is never read back.
-			ls_num = Str(i)
-			Item = LayersDialog.LayerView.Items.Add(ls_num)
+			Item = LayersDialog.LayerView.Items.Add(Str(i))
 			If Item.SubItems.Count > 1 Then
 				Item.SubItems.Item(1).Text = RxClientView1.FileLayerName(i) ' Name
 			Else 
