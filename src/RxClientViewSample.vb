@@ -318,7 +318,7 @@ Friend Class RxClientViewSample
 	''' </summary>
 	Public Sub mnuVectorLayers_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuVectorLayers.Click
         Dim Item As ListViewItem
-        Dim lb_State As Short
+        Dim LayerState As Short
 		Dim i As Short
 		' Make 4 columns
 		LayersDialog.LayerView.Clear()
@@ -365,13 +365,13 @@ Friend Class RxClientViewSample
 				' Only the exact text "On" turns a layer on; any other text, including "on", or a
 				' missing State cell sets it to 0.
 				If Item.SubItems.Count > 3 AndAlso Item.SubItems.Item(3).Text = "On" Then
-					lb_State = 1
+					LayerState = 1
 				Else 
-					lb_State = 0
+					LayerState = 0
 				End If
 				' Like the pen table, row i maps to layer i by position, so the rows must stay in
 				' their original order.
-				RxClientView1.FileLayerState(i) = lb_State
+				RxClientView1.FileLayerState(i) = LayerState
 			Next 
 		Else 
 			RxClientView1.FileLayerRestore()
