@@ -19,7 +19,7 @@ Friend Class PenDialog
         Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            For i = 0 To PenView.Items.Count - 1 Step 1
+            For i = 0 To PenView.Items.Count - 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
                     If Item.SubItems.Count > 1 Then
@@ -40,7 +40,7 @@ Friend Class PenDialog
         Dim Item As System.Windows.Forms.ListViewItem
 
         If PenView.Items.Count > 0 And Not LoadingRow Then
-            For i = 0 To PenView.Items.Count - 1 Step 1
+            For i = 0 To PenView.Items.Count - 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
                     If Item.SubItems.Count > 2 Then
@@ -62,7 +62,7 @@ Friend Class PenDialog
         If ColorDialogColor.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Image1.BackColor = ColorDialogColor.Color
         If PenView.Items.Count > 0 Then
-            For i = 0 To PenView.Items.Count - 1 Step 1
+            For i = 0 To PenView.Items.Count - 1
                 Item = PenView.Items(i)
                 If Item.Selected = True Then
                     If Item.SubItems.Count > 3 Then
